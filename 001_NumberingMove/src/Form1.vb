@@ -66,7 +66,7 @@ Public Class Form1
                 BtoN(My.Settings.起動時に番号を初期化する) +
                 BtoN(My.Settings.新日付起動時に番号を初期化する)
 
-        BtoN(My.Settings.is記号)
+        s += BtoN(My.Settings.is記号)
 
         パラメータ取得 = QstrQ(移動フォルダComboBox.Text)
         パラメータ取得 = パラメータ取得 + " /F" + QstrQ(s)

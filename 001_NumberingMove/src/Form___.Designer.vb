@@ -137,9 +137,9 @@ Partial Class Form_設定
         '起動時に番号を初期化するCheckBox1
         '
         Me.起動時に番号を初期化するCheckBox1.AutoSize = True
-        Me.起動時に番号を初期化するCheckBox1.Checked = My.MySettings.Default.新日付起動時に番号を初期化する
+        Me.起動時に番号を初期化するCheckBox1.Checked = My.MySettings.Default.起動時に番号を初期化する
         Me.起動時に番号を初期化するCheckBox1.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.起動時に番号を初期化するCheckBox1.DataBindings.Add(New System.Windows.Forms.Binding("Checked", My.MySettings.Default, "新日付起動時に番号を初期化する", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.起動時に番号を初期化するCheckBox1.DataBindings.Add(New System.Windows.Forms.Binding("Checked", My.MySettings.Default, "起動時に番号を初期化する", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.起動時に番号を初期化するCheckBox1.Location = New System.Drawing.Point(24, 16)
         Me.起動時に番号を初期化するCheckBox1.Name = "起動時に番号を初期化するCheckBox1"
         Me.起動時に番号を初期化するCheckBox1.Size = New System.Drawing.Size(212, 27)
