@@ -70,11 +70,14 @@ Friend Module Helpers
     ''' </summary>
     Function 応答して(動作 As Action, Optional 応答 As Action(Of Form) = Nothing) As List(Of String)
         Dim 済み As New HashSet(Of Form)
+        Dim 期限 = Now.AddSeconds(20)
         出た窓 = New List(Of String)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick,
             Sub()
                 For Each d In Application.OpenForms.Cast(Of Form)().ToList()
+                    ' A window still open past the time limit is closed, so a broken job fails instead of hanging.
+                    If d.Modal AndAlso Now > 期限 Then d.Close()
                     If d.Modal AndAlso d.Visible AndAlso 済み.Add(d) Then
                         Dim m = d.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                         出た窓.Add(If(m Is Nothing, d.Text, CStr(m.GetValue(d))))

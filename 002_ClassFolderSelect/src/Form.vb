@@ -33,7 +33,7 @@ Public Class Form
     Private Sub FormFolder_指定_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub FormFolderSelect_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub FormFolderSelect_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         FormPath表示.Close()
         Timer1.Stop()
     End Sub
@@ -267,7 +267,7 @@ Public Class Form
     End Sub
 
     Function IsOkFolder(ByVal path As String) As Boolean
-        Dim attr As IO.FileAttributes = IO.File.GetAttributes(path & "\")
+        Dim attr As IO.FileAttributes = IO.File.GetAttributes(path)
         Select Case True
             Case (attr And IO.FileAttributes.System) = IO.FileAttributes.System
                 Return False
