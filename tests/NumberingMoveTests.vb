@@ -2,10 +2,17 @@ Imports NumberingMove
 
 ''' <summary>NumberingMove's jobs, Form1 shown as the program shows it.</summary>
 Public Class NumberingMoveTests
-    Private Shared ReadOnly 空 As String() = {}
-
     Private Shared Function 名前(folder As String) As String()
         Return Directory.GetFileSystemEntries(folder).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(n) n, StringComparer.Ordinal).ToArray()
+    End Function
+
+    ''' <summary>Form1 moving what it sees into 移動 after a 100 ms wait, with 設定 on top.</summary>
+    Private Shared Function 移動先で開く(移動 As String, Optional 設定 As Action(Of NumberingMove.My.MySettings) = Nothing) As Form1
+        Return 開く(Sub(s)
+                       s.移動フォルダ = 移動
+                       s.Wait = "100"
+                       設定?.Invoke(s)
+                   End Sub)
     End Function
 
     <Fact>
@@ -61,11 +68,7 @@ Public Class NumberingMoveTests
     <Fact>
     Sub 監視と移動_新しいファイルを番号名で移動フォルダへ移す()
         Dim 移動 = 一時フォルダ()
-        Dim f = 開く(Sub(s)
-                        s.移動フォルダ = 移動
-                        s.前付加 = "trip"
-                        s.Wait = "100"
-                    End Sub)
+        Dim f = 移動先で開く(移動, Sub(s) s.前付加 = "trip")
         Dim 監視 = 部品(f, "TextBox監視フォルダ").Text
         Try
             Dim 出た = 応答して(Sub()
@@ -86,10 +89,7 @@ Public Class NumberingMoveTests
     <Fact>
     Sub 監視と移動_ThumbsDbと隠しファイルとフォルダと別フォルダの作成は移さない()
         Dim 移動 = 一時フォルダ()
-        Dim f = 開く(Sub(s)
-                        s.移動フォルダ = 移動
-                        s.Wait = "100"
-                    End Sub)
+        Dim f = 移動先で開く(移動)
         Dim 監視 = 部品(f, "TextBox監視フォルダ").Text
         Try
             Dim 出た = 応答して(Sub()
@@ -115,10 +115,7 @@ Public Class NumberingMoveTests
     Sub 監視と移動_移動先に同名があれば既存中断で止める()
         Dim 移動 = 一時フォルダ()
         File.WriteAllText(Path.Combine(移動, "001.txt"), "old")
-        Dim f = 開く(Sub(s)
-                        s.移動フォルダ = 移動
-                        s.Wait = "100"
-                    End Sub)
+        Dim f = 移動先で開く(移動)
         Dim 監視 = 部品(f, "TextBox監視フォルダ").Text
         Try
             Dim 出た = 応答して(Sub()
@@ -137,12 +134,10 @@ Public Class NumberingMoveTests
     <Fact>
     Sub 監視と移動_記号モードでは記号で名付けて記号を進める()
         Dim 移動 = 一時フォルダ()
-        Dim f = 開く(Sub(s)
-                        s.移動フォルダ = 移動
-                        s.is記号 = True
-                        s.記号 = "あ"
-                        s.Wait = "100"
-                    End Sub)
+        Dim f = 移動先で開く(移動, Sub(s)
+                                      s.is記号 = True
+                                      s.記号 = "あ"
+                                  End Sub)
         Try
             File.WriteAllText(Path.Combine(部品(f, "TextBox監視フォルダ").Text, "a.txt"), "")
             Assert.True(待つ(Function() 名前(移動).Length > 0))
