@@ -560,6 +560,7 @@ Public Class Form1
                 i = ChrW(AscW(i) + ad)
         End Select
         記号ComboBox.Text = i
+        新規名変更()
     End Sub
 
     Private Sub 記号ComboBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 記号ComboBox.TextChanged
@@ -588,6 +589,7 @@ Public Class Form1
 
     Private Sub 記号基礎Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 記号基礎Button.Click
         記号ComboBox.Text = 記号基礎Button.Text
+        新規名変更()
     End Sub
 
     Private Sub 番号RadioButton_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 番号RadioButton.CheckedChanged
