@@ -1,4 +1,4 @@
-' Stand-in, not the project's own code, for two parts of Mono's Windows Forms and settings:
+' Stand-in, not the project's own code, for three parts of Mono's Windows Forms and settings:
 ' - Mono's data binding does not listen to INotifyPropertyChanged, so a control bound to My.Settings
 '   keeps its old value when the code sets that setting (起動時設定's number reset, the /F, /S and /J
 '   options). It listens to an event named after the property with "Changed"; this part of
@@ -6,6 +6,8 @@
 ' - Mono's settings file writes a setting that kept its default as empty and trims every value when
 '   it reads it back, so after a restart the number format, the wait time and the date format's
 '   trailing space are lost. 設定ファイル keeps the settings in a file of its own instead.
+' - Mono's multi-line TextBox puts a bare LF where Enter is typed, and the two list editors' lines
+'   are split on CRLF, so a new line would join the one before it. The lists' bare LFs become CRLF.
 ' NumberingMove.vbproj compiles it in only where the OS is not Windows.
 Imports System.Configuration
 Imports System.Xml
@@ -27,6 +29,13 @@ Namespace My
         End Sub
 
         Protected Overrides Sub OnPropertyChanged(sender As Object, e As ComponentModel.PropertyChangedEventArgs)
+            If e.PropertyName = NameOf(移動フォルダリスト) OrElse e.PropertyName = NameOf(書式LIST) Then
+                Dim 一覧 As String = CStr(Me(e.PropertyName)).Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
+                If 一覧 <> CStr(Me(e.PropertyName)) Then
+                    Me(e.PropertyName) = 一覧
+                    Return
+                End If
+            End If
             MyBase.OnPropertyChanged(sender, e)
             Dim 通知 = GetType(MySettings).GetField(e.PropertyName & "ChangedEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             If 通知 IsNot Nothing Then

@@ -181,19 +181,21 @@ Public Class NumberingMoveTests
     Sub 記号_記号モードで記号を進め基礎記号に戻す()
         Dim f = 開く(Sub(s)
                         s.前付加 = "trip"
-                        s.記号 = "B"
+                        s.記号 = "A"
                     End Sub)
         Try
             CType(部品(f, "記号RadioButton"), RadioButton).Checked = True
             Assert.True(部品(f, "記号ComboBox").Visible)
             Assert.False(部品(f, "番号TextBox").Visible)
-            Assert.Equal("tripB", 部品(f, "TextBoxFileName").Text)
-            押す(f, "次記号Button")
+            Assert.Equal("tripA", 部品(f, "TextBoxFileName").Text)
             押す(f, "次記号Button")
             押す(f, "前記号Button")
+            Assert.Equal("tripA", 部品(f, "TextBoxFileName").Text)
+            押す(f, "次記号Button")
+            押す(f, "次記号Button")
             Assert.Equal("tripC", 部品(f, "TextBoxFileName").Text)
             押す(f, "記号基礎Button")
-            Assert.Equal("tripB", 部品(f, "TextBoxFileName").Text)
+            Assert.Equal("tripA", 部品(f, "TextBoxFileName").Text)
         Finally
             閉じる(f)
         End Try
@@ -294,7 +296,7 @@ Public Class NumberingMoveTests
                                 Sub(d)
                                     If TypeOf d Is Form_移動フォルダリスト登録 Then
                                         編集前 = 部品(d, "TextBox1").Text
-                                        部品(d, "TextBox1").Text = "/x/a" & vbCrLf & "/x/b"
+                                        部品(d, "TextBox1").Text = "/x/a" & vbLf & "/x/b"
                                         d.Close()
                                     Else
                                         d.DialogResult = DialogResult.OK
@@ -317,7 +319,7 @@ Public Class NumberingMoveTests
             応答して(Sub() 押す(f, "設定Button"),
                      Sub(d)
                          If TypeOf d Is Form_List Then
-                             部品(d, "TextBox1").Text = "yyyy" & vbCrLf & "MM"
+                             部品(d, "TextBox1").Text = "yyyy" & vbLf & "MM"
                              d.Close()
                          Else
                              押す(d, "Button登録")
