@@ -34,7 +34,7 @@ Public Class Form
     End Sub
 
     Private Sub FormFolderSelect_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        FormPath表示.Close()
+        FormPath表示.Dispose()
         Timer1.Stop()
     End Sub
 
