@@ -85,7 +85,7 @@ Public Class FolderSelectTests
 
     <Fact>
     Sub ドライブ一覧_特殊フォルダを選ぶとそこへ移る()
-        Dim 項目 As String() = Nothing
+        Dim 項目 As String() = Nothing, 文字の後 As String = Nothing
         Dim f = 選ぶ(フォルダ(), Sub(c)
                                    c.Key処理(キー(Keys.Home))
                                    c.Key処理(キー(Keys.Control Or Keys.S))
@@ -95,6 +95,11 @@ Public Class FolderSelectTests
                              Dim lb = CType(部品(d, "ListBox_drive"), ListBox)
                              項目 = lb.Items.Cast(Of String)().Take(3).ToArray()
                              lb.Focus()
+                             ' A letter that matches nothing does not make a later move choose.
+                             呼ぶ(lb, "OnKeyPress", New KeyPressEventArgs("q"c))
+                             呼ぶ(lb, "OnKeyUp", New KeyEventArgs(Keys.Q))
+                             lb.SelectedIndex = 2
+                             文字の後 = CType(d, FormFolder_Drive).結果path
                              lb.SelectedIndex = 1
                              呼ぶ(lb, "OnKeyPress", New KeyPressEventArgs(ControlChars.Cr))
                          Else
@@ -102,6 +107,7 @@ Public Class FolderSelectTests
                          End If
                      End Sub)
         Assert.Equal({"デスクトップ", "マイドキュメント", "マイピクチャ"}, 項目)
+        Assert.Equal("", 文字の後)
         Assert.Equal(マイドキュメント, f.SelectedPath)
     End Sub
 

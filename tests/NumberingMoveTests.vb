@@ -126,6 +126,22 @@ Public Class NumberingMoveTests
             Assert.Equal("old", File.ReadAllText(Path.Combine(移動, "001.txt")))
             Assert.Equal({"a.txt"}, 名前(監視))
             Assert.Equal("1", 部品(f, "番号TextBox").Text)
+
+            ' A file that arrives while the box is open is moved after all, and the one stopped stays.
+            Dim d = Path.Combine(監視, "d.txt")
+            応答して(Sub()
+                         File.WriteAllText(Path.Combine(監視, "c.txt"), "c")
+                         待つ(Function() 出た窓.Count > 0 AndAlso Not File.Exists(d))
+                     End Sub,
+                     Sub(box)
+                         File.Delete(Path.Combine(移動, "001.txt"))
+                         File.WriteAllText(d, "d")
+                         待つ(Function() False, 500)
+                         box.Close()
+                     End Sub)
+            Assert.Equal({"001.txt"}, 名前(移動))
+            Assert.Equal("d", File.ReadAllText(Path.Combine(移動, "001.txt")))
+            Assert.Equal({"a.txt", "c.txt"}, 名前(監視))
         Finally
             閉じる(f)
         End Try

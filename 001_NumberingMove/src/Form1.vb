@@ -339,11 +339,13 @@ Public Class Form1
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Timer1.Stop()
-        For Each f In FileNames
+        ' The batch is taken out of the list before it runs, including names that CopyRtn gives up
+        ' on, so a name that Created adds while a message box or DoEvents pumps waits for the next Tick.
+        Dim batch As String() = FileNames.ToArray()
+        FileNames.Clear()
+        For Each f In batch
             CopyRtn(f)
         Next
-        ' The list is cleared after the whole batch, including names that CopyRtn gave up on.
-        FileNames.Clear()
     End Sub
 
     Private Sub ComboBox書式_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -461,6 +463,7 @@ Public Class Form1
         If foo.ショートカット作成指令 Then
             ショートカット作成()
         End If
+        foo.Dispose()
     End Sub
 
     Private Sub 登録Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles フォルダ登録Button.Click
@@ -479,6 +482,7 @@ Public Class Form1
 
         foo = New Form_移動フォルダリスト登録()
         foo.ShowDialog()
+        foo.Dispose()
         Set移動フォルダリスト()
     End Sub
 
@@ -490,6 +494,7 @@ Public Class Form1
         foo.TextBox作成ファイル名.Text = System.IO.Path.GetFileName(移動フォルダComboBox.Text)
         foo.ComboBox保存フォルダ.Text = 移動フォルダComboBox.Text
         foo.ShowDialog()
+        foo.Dispose()
         ショートカット作成中 = False
     End Sub
 
@@ -541,6 +546,8 @@ Public Class Form1
     Public Sub 記号変更(ByVal ad As Integer)
         Dim i As String
         i = Mid(記号ComboBox.Text, 1, 1)
+        ' An empty symbol has no code point to step, so it stays empty.
+        If i = "" Then Exit Sub
         Select Case i
             ' Hiragana and full-width katakana are stepped through half-width katakana, whose
             ' order has no small or voiced forms. So あ+1 gives い and not ぃ, and the result is

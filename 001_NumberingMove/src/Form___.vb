@@ -46,6 +46,7 @@ Public Class Form_設定
             .ShowDialog()
             ' ShowDialog blocks until the list editor closes, so the reload picks up its edits.
             Call ListSet()
+            .Dispose()
         End With
     End Sub
 

@@ -54,13 +54,13 @@ Public Class Form_ショートカット作成
             objShellType.InvokeMember("IconLocation", System.Reflection.BindingFlags.SetProperty, Nothing, oShortcut, New Object() {Application.ExecutablePath & ",0"})
             'Saveメソッド呼び出し
             objShellType.InvokeMember("Save", System.Reflection.BindingFlags.InvokeMethod, Nothing, oShortcut, Nothing)
-
-            'オブジェクト解放（必須）
-            System.Runtime.InteropServices.Marshal.FinalReleaseComObject(oShortcut)
-            System.Runtime.InteropServices.Marshal.FinalReleaseComObject(oShell)
         Catch ex As Exception
             Beep()
             MessageBox.Show(ex.Message)
+        Finally
+            'オブジェクト解放（必須）
+            If oShortcut IsNot Nothing Then System.Runtime.InteropServices.Marshal.FinalReleaseComObject(oShortcut)
+            If oShell IsNot Nothing Then System.Runtime.InteropServices.Marshal.FinalReleaseComObject(oShell)
         End Try
     End Sub
 

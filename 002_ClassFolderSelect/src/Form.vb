@@ -19,6 +19,9 @@ Public Class Form
         If Not IO.Directory.Exists(SelectedPath) Then
             SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         End If
+        ' A bare drive such as "C:" becomes its root "C:\", or Combine would make "C:sub", relative to
+        ' that drive's current directory.
+        If SelectedPath.EndsWith(":") Then SelectedPath &= "\"
         ' Difference between outer size and client size (borders and title bar). It turns a wanted
         ' list size into a form size, and Resize subtracts it again.
         Client差 = Size - ClientSize
@@ -259,6 +262,7 @@ Public Class Form
                 SelectedPath = .結果path
                 リストフォルダ()
             End If
+            .Dispose()
         End With
         FormPath表示.Visible = True
         Opacity = 1
@@ -368,6 +372,7 @@ Public Class Form
                 End If
 
             End If
+            .Dispose()
         End With
 
     End Sub

@@ -82,6 +82,14 @@ Public Class FormFolder_Drive
         End Select
     End Sub
 
+    ''' <summary>
+    ''' A letter that matched no item is forgotten when its key comes up, so a later mouse or
+    ''' arrow-key change does not commit.
+    ''' </summary>
+    Private Sub ListBox_drive_KeyUp(sender As Object, e As KeyEventArgs) Handles ListBox_drive.KeyUp
+        PressedKey = Nothing
+    End Sub
+
     Private Sub ListBox_drive_Click(sender As Object, e As System.EventArgs) Handles ListBox_drive.Click
         決定()
     End Sub

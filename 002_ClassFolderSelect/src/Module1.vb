@@ -48,6 +48,7 @@ Public Module Module1
             If .IsOk Then
                 c.Text = .SelectedPath
             End If
+            .Dispose()
         End With
     End Sub
 
