@@ -168,11 +168,11 @@ Public Class Form1
         DragEnt(e)
     End Sub
 
-    Private Sub TextBox保存フォルダ_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TextBox監視フォルダ.DragDrop
+    Private Sub TextBox監視フォルダ_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TextBox監視フォルダ.DragDrop
         TextBox監視フォルダ.Text = getDrop(e)
     End Sub
 
-    Private Sub TextBox保存フォルダ_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TextBox監視フォルダ.DragEnter
+    Private Sub TextBox監視フォルダ_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TextBox監視フォルダ.DragEnter
         DragEnt(e)
     End Sub
 
@@ -268,25 +268,18 @@ Public Class Form1
     End Sub
     Private FileNames As New List(Of String)
     Private Sub FileSystemWatcher1_Deleted(ByVal sender As Object, ByVal e As System.IO.FileSystemEventArgs) Handles FileSystemWatcher1.Deleted
-        Dim fullPath As String
-        Dim f As String
-
-        fullPath = e.FullPath
-        f = e.Name
-
     End Sub
 
     Public Sub CopyRtn(ByVal fileName As String)
 
-        Dim extension As String '拡張子
+        Dim targetName As String
 
         Dim f As String
         Dim g As String
         Dim i As Integer
 
-        ' Despite its name, extension holds the full target name. With TextBoxFileName "trip005"
-        ' and source "IMG_1234.JPG" it is "trip005.JPG".
-        extension = TextBoxFileName.Text & System.IO.Path.GetExtension(fileName)
+        ' With TextBoxFileName "trip005" and source "IMG_1234.JPG" the target name is "trip005.JPG".
+        targetName = TextBoxFileName.Text & System.IO.Path.GetExtension(fileName)
 
         f = System.IO.Path.Combine(TextBox監視フォルダ.Text, fileName)
         ' Waits for the file to appear, pumping messages between checks. The check at 1000 ends
@@ -301,7 +294,7 @@ Public Class Form1
                 Exit Sub
             End If
         Next i
-        g = System.IO.Path.Combine(移動フォルダComboBox.Text, extension)
+        g = System.IO.Path.Combine(移動フォルダComboBox.Text, targetName)
         ' An existing target stops the move, even though CopyFile below is allowed to overwrite.
         If System.IO.File.Exists(g) Then
             MessageBox.Show(g, "既存中断", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -327,7 +320,6 @@ Public Class Form1
             End Try
         Catch ex As Exception
             MsgBox(ex.Message)
-            extension = ""
         End Try
 
     End Sub
