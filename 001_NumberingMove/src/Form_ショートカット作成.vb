@@ -1,5 +1,4 @@
 Option Explicit On
-Imports Etc = System.Environment
 
 ''' <summary>
 ''' The caller fills パラメータ文字列 before showing the form, and both the shortcut and the batch file pass
@@ -9,14 +8,14 @@ Public Class Form_ショートカット作成
     ''' <summary>GUI処理実行パラメータ文字列</summary>
     Public パラメータ文字列 As String
 
-    Private Sub Form_bat作成_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_ショートカット作成_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Whatever text the box already holds stays as the first choice, with the desktop folder
         ' second.
         With ComboBox保存フォルダ
             .Items.Add(.Text)
             'デスクトップパスを取得する
-            .Items.Add(Etc.GetFolderPath(Etc.SpecialFolder.DesktopDirectory))
+            .Items.Add(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         End With
     End Sub
 
