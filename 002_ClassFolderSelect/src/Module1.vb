@@ -1,6 +1,3 @@
-Imports System.Windows.Forms.VisualStyles.VisualStyleElement
-Imports Microsoft.VisualBasic.FileIO
-
 Public Module Module1
     ''' <summary>
     ''' Moves the pointer to the control's centre.
